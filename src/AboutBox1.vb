@@ -9,8 +9,4 @@ Public NotInheritable Class AboutBox1
         txtDescription.Text = My.Application.Info.Description
     End Sub
 
-    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Me.Close()
-    End Sub
-
 End Class
