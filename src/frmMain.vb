@@ -56,6 +56,8 @@ Public Class frmMain
 
             If txtCommandLineArguments.Text <> "" Then
                 Process1.StartInfo.Arguments = txtCommandLineArguments.Text
+            Else
+                Process1.StartInfo.Arguments = ""
             End If
 
             ' Without the shell, FileName must name an executable; documents are not opened
@@ -149,6 +151,7 @@ Public Class frmMain
 
         If Now() >= dteStopTime Then
             tmrStop.Enabled = False
+            blnStopTimeSelected = False
             KillTheProgram()
         End If
 

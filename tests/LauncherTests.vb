@@ -118,6 +118,13 @@ Public Class LauncherTests
         Dim pid As String = Regex.Match(main.txtStatus.Text, "Pid (\d+)").Groups(1).Value
         Assert.Equal({"/bin/sleep", "30"}, File.ReadAllText("/proc/" & pid & "/cmdline").TrimEnd(vbNullChar).Split(vbNullChar))
         Assert.True(Unlocked())
+
+        ' Arguments cleared from the box are not passed again: sleep without them ends at once.
+        main.Process1.Kill()
+        main.Process1.WaitForExit()
+        Launch("/bin/sleep", "")
+        Assert.True(PumpUntil(Function() Regex.Matches(main.txtStatus.Text, "Pid ").Count = 2, 5))
+        Assert.True(main.Process1.WaitForExit(5000))
     End Sub
 
     <Fact>
@@ -156,6 +163,13 @@ Public Class LauncherTests
         Launch("/bin/true", "")
         Assert.True(PumpUntil(Function() main.txtStatus.Text.Contains("Attempting to stop program."), 10))
         Assert.Contains("Error: ", main.txtStatus.Text)
+        Assert.True(Unlocked())
+
+        ' A passed stop time does not stop a later launch.
+        main.txtStatus.Text = ""
+        Launch("/bin/sleep", "30")
+        Assert.True(PumpUntil(Function() main.txtStatus.Text.Contains("Pid "), 5))
+        Assert.DoesNotContain("Waiting for Stop Time", main.txtStatus.Text)
         Assert.True(Unlocked())
     End Sub
 
