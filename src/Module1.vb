@@ -26,11 +26,10 @@ Module Module1
         Public Shared Function DisablePowerSaving() As EXECUTION_STATE
             ' With ES_CONTINUOUS, these requirements stay in force for this thread until another
             ' ES_CONTINUOUS call replaces them.
-            Dim previousState As EXECUTION_STATE = NativeMethods.SetThreadExecutionState( _
+            Return NativeMethods.SetThreadExecutionState( _
                 EXECUTION_STATE.ES_CONTINUOUS Or _
                 EXECUTION_STATE.ES_DISPLAY_REQUIRED Or _
                 EXECUTION_STATE.ES_SYSTEM_REQUIRED)
-            Return previousState
         End Function
 
 
@@ -41,8 +40,7 @@ Module Module1
         Public Shared Function EnablePowerSaving() As EXECUTION_STATE
             ' ES_CONTINUOUS alone clears the display and system requirements set by
             ' DisablePowerSaving.
-            Dim previousState As EXECUTION_STATE = NativeMethods.SetThreadExecutionState(EXECUTION_STATE.ES_CONTINUOUS)
-            Return previousState
+            Return NativeMethods.SetThreadExecutionState(EXECUTION_STATE.ES_CONTINUOUS)
         End Function
 
 
